@@ -1,0 +1,22 @@
+Imports System.IO
+Imports Mono.Data.Sqlite
+
+' The tests share one database file and change its settings row, so they run one at a time.
+<Assembly: Xunit.CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Makes the tests' database (the "EMR" connection string of App.config) anew from the shipped
+''' schema, then runs the given SQL on it.
+''' </summary>
+Public Module TestDatabase
+    Public Sub Create(ByVal sql As String)
+        Dim path As String = System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "test.db")
+        File.Delete(path)
+        Using connection As New SqliteConnection("Data Source=" & path)
+            connection.Open()
+            Using command As New SqliteCommand(File.ReadAllText(System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "schema.sql")) & sql, connection)
+                command.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+End Module
