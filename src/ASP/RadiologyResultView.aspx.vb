@@ -10,6 +10,7 @@ Namespace ASP
 ''' </summary>
 Public Class emr_radiologyresultview_aspx
     Inherits Global.EMR_RadiologyResultView
+    Implements System.Web.SessionState.IRequiresSessionState
 
     ''' <summary>
     ''' These shared fields are filled once per application domain, by the first instance that is
