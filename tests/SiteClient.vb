@@ -42,7 +42,9 @@ Public Class SiteClient
         Dim form As New Dictionary(Of String, String)(fields) From {
             {"ScriptManager1", "updPanel1|" & eventTarget}, {"__EVENTTARGET", eventTarget}, {"__EVENTARGUMENT", eventArgument},
             {"__VIEWSTATE", HiddenField("__VIEWSTATE")}, {"__EVENTVALIDATION", HiddenField("__EVENTVALIDATION")}, {"__ASYNCPOST", "true"}}
-        Send(HttpMethod.Post, PagePath, New FormUrlEncodedContent(form))
+        ' FormUrlEncodedContent refuses a view state this long, so the form is encoded here.
+        Dim body As String = String.Join("&", form.Select(Function(field) WebUtility.UrlEncode(field.Key) & "=" & WebUtility.UrlEncode(field.Value)))
+        Send(HttpMethod.Post, PagePath, New StringContent(body, Text.Encoding.UTF8, "application/x-www-form-urlencoded"))
         Return lastBody
     End Function
 

@@ -77,6 +77,18 @@ Public Class SiteTests
     End Sub
 
     <Fact>
+    Public Sub PagerShowsThe101stOrderOnPage2AndGoesBack()
+        Dim browser As New SiteClient(signIn:=True)
+        browser.GetPage(SiteClient.PagePath)
+        Assert.Contains("RAD-2150", browser.AsyncPostBack("btnSearch", "", SiteClient.SearchFields(patientNo:="104")))
+        ' The answer's script put the converted number in the field, which the browser posts since.
+        Dim page2 As String = browser.AsyncPostBack("GridView1", "Page$2", SiteClient.SearchFields(patientNo:="0000000104"))
+        Assert.Contains("RAD-2050", page2)
+        Assert.DoesNotContain("RAD-2051", page2)
+        Assert.Contains("RAD-2150", browser.AsyncPostBack("GridView1", "Page$1", SiteClient.SearchFields(patientNo:="0000000104")))
+    End Sub
+
+    <Fact>
     Public Sub PageMethodAnswersTheViewersAddress()
         Assert.Equal("{""d"":""http://127.0.0.1:8080/pacs/viewer?patientid=101&accessionno=RAD-1001""}",
                      New SiteClient(signIn:=True).CallPacsLink("{""paramData"":{""ptno"":""0000000101"",""orderno"":""RAD-1001""}}"))
