@@ -15,7 +15,8 @@ Public Class SignInHandler
     End Property
 
     Public Sub ProcessRequest(ByVal context As HttpContext) Implements IHttpHandler.ProcessRequest
-        Dim returnUrl As String = context.Request.QueryString("ReturnUrl")
+        ' Without a way back, the site's root, which leads to the page.
+        Dim returnUrl As String = If(String.IsNullOrEmpty(context.Request.QueryString("ReturnUrl")), "/", context.Request.QueryString("ReturnUrl"))
         Dim userName As String = context.Request.Form("UserName")
         If context.Request.HttpMethod = "POST" AndAlso Not String.IsNullOrEmpty(userName) Then
             context.Session(GenFunction.SessionUserKey) = userName
