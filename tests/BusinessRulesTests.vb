@@ -2,7 +2,7 @@ Imports Cylaza.Sysatro.CAS.Core
 Imports Xunit
 
 ''' <summary>
-''' The PACS link, the search and the patient-number rule, through the real classes on a database
+''' The search and the patient-number rule, through the real classes on a database
 ''' made from the shipped schema.
 ''' </summary>
 Public Class BusinessRulesTests
@@ -18,28 +18,6 @@ Public Class BusinessRulesTests
             ('R3', '0000000001', '2026-02-05 09:00:00', 'MRI Knee', 'CA', 'Dr. Sara Nasser'),
             ('R4', '0000000002', '2026-04-05 09:00:00', 'X-Ray Hand', 'FR', 'Dr. Omar Yousef'),
             ('R5', '0000000003', '2026-05-05 09:00:00', 'X-Ray Chest', 'FR', 'Dr. Sara Nasser');"
-
-    Private Shared Function PacsLink(ByVal settingsSql As String) As String
-        TestDatabase.Create(settingsSql)
-        Return EMR_RadiologyResultView.CallPacsLink(New Dictionary(Of String, String) From {{"ptno", "0000000123"}, {"orderno", " RAD-7 "}})
-    End Function
-
-    <Fact>
-    Public Sub PacsLinkFormat4GivesThePatientAndTheViewersSignIn()
-        Assert.Equal("http://pacs.test/viewer?PatientID=123&Username=reader&Password=secret",
-                     PacsLink("UPDATE HOSPITAL_SETTINGS SET PACS_LINK = 'http://pacs.test/viewer?', PACS_LINK_FORMAT = 'Format-4', PACS_USERNAME = 'reader', PACS_PASSWORD = 'secret';"))
-    End Sub
-
-    <Fact>
-    Public Sub PacsLinkOtherFormatGivesThePatientAndTheOrder()
-        Assert.Equal("http://pacs.test/view?pid=123&accessionno=RAD-7",
-                     PacsLink("UPDATE HOSPITAL_SETTINGS SET PACS_LINK = 'http://pacs.test/view?pid=', PACS_LINK_FORMAT = 'Format-1';"))
-    End Sub
-
-    <Fact>
-    Public Sub PacsLinkIsEmptyWhenPacsIsOff()
-        Assert.Equal("", PacsLink("UPDATE HOSPITAL_SETTINGS SET ENABLE_PACS_BUTTON = 0;"))
-    End Sub
 
     <Fact>
     Public Sub SearchTakesEveryFilterTogetherNewestFirst()

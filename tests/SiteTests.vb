@@ -88,10 +88,28 @@ Public Class SiteTests
         Assert.Contains("RAD-2150", browser.AsyncPostBack("GridView1", "Page$1", SiteClient.SearchFields(patientNo:="0000000104")))
     End Sub
 
+    ''' <summary>
+    ''' Asks the page method for order RAD-1001 of patient 0000000101 with the site's settings row
+    ''' changed by settingsSql, which is put back after.
+    ''' </summary>
+    Private Shared Function PacsLink(ByVal browser As SiteClient, ByVal settingsSql As String) As String
+        Dim database As String = ConfigurationManager.AppSettings("SiteDatabase")
+        TestDatabase.Run(database, "CREATE TABLE SHIPPED_SETTINGS AS SELECT * FROM HOSPITAL_SETTINGS;" & settingsSql)
+        Try
+            Return browser.CallPacsLink("{""paramData"":{""ptno"":""0000000101"",""orderno"":"" RAD-1001 ""}}")
+        Finally
+            TestDatabase.Run(database, "DELETE FROM HOSPITAL_SETTINGS; INSERT INTO HOSPITAL_SETTINGS SELECT * FROM SHIPPED_SETTINGS; DROP TABLE SHIPPED_SETTINGS;")
+        End Try
+    End Function
+
     <Fact>
-    Public Sub PageMethodAnswersTheViewersAddress()
-        Assert.Equal("{""d"":""http://127.0.0.1:8080/pacs/viewer?patientid=101&accessionno=RAD-1001""}",
-                     New SiteClient(signIn:=True).CallPacsLink("{""paramData"":{""ptno"":""0000000101"",""orderno"":""RAD-1001""}}"))
+    Public Sub PageMethodAnswersTheViewersAddressBySettingsToASignedInUserOnly()
+        Dim browser As New SiteClient(signIn:=True)
+        Assert.Equal("{""d"":""http://127.0.0.1:8080/pacs/viewer?patientid=101&accessionno=RAD-1001""}", PacsLink(browser, ""))
+        Assert.Equal("{""d"":""http://pacs.test/viewer?PatientID=101&Username=reader&Password=secret""}",
+                     PacsLink(browser, "UPDATE HOSPITAL_SETTINGS SET PACS_LINK = 'http://pacs.test/viewer?', PACS_LINK_FORMAT = 'Format-4', PACS_USERNAME = 'reader', PACS_PASSWORD = 'secret';"))
+        Assert.Equal("{""d"":""""}", PacsLink(browser, "UPDATE HOSPITAL_SETTINGS SET ENABLE_PACS_BUTTON = 0;"))
+        Assert.Equal("{""d"":""""}", PacsLink(New SiteClient(signIn:=False), ""))
     End Sub
 
     <Fact>
