@@ -561,7 +561,6 @@ Public Class emr_radiologyresultview_aspx
 
     Public Sub __DataBinding__control28(ByVal sender As Object, ByVal e As EventArgs)
         Dim target As HtmlInputHidden = CType(sender, HtmlInputHidden)
-        Dim container As IDataItemContainer = CType(target.BindingContainer, IDataItemContainer)
         ' Eval reads the field from the row currently being bound. A missing field name throws
         ' during data binding. A DBNull value becomes an empty string through Convert.ToString.
         target.Value = Convert.ToString(Me.Eval("MSG_DATE"), CultureInfo.CurrentCulture)
@@ -579,7 +578,6 @@ Public Class emr_radiologyresultview_aspx
 
     Public Sub __DataBinding__control29(ByVal sender As Object, ByVal e As EventArgs)
         Dim target As HtmlInputHidden = CType(sender, HtmlInputHidden)
-        Dim container As IDataItemContainer = CType(target.BindingContainer, IDataItemContainer)
         target.Value = Convert.ToString(Me.Eval("REQ_STATUS"), CultureInfo.CurrentCulture)
     End Sub
 
@@ -595,7 +593,6 @@ Public Class emr_radiologyresultview_aspx
 
     Public Sub __DataBinding__control30(ByVal sender As Object, ByVal e As EventArgs)
         Dim target As HtmlInputHidden = CType(sender, HtmlInputHidden)
-        Dim container As IDataItemContainer = CType(target.BindingContainer, IDataItemContainer)
         target.Value = Convert.ToString(Me.Eval("VSC_SLNO"), CultureInfo.CurrentCulture)
     End Sub
 
@@ -612,7 +609,6 @@ Public Class emr_radiologyresultview_aspx
 
     Public Sub __DataBinding__control31(ByVal sender As Object, ByVal e As EventArgs)
         Dim target As HtmlInputHidden = CType(sender, HtmlInputHidden)
-        Dim container As IDataItemContainer = CType(target.BindingContainer, IDataItemContainer)
         target.Value = Convert.ToString(Me.Eval("ADM_DATE"), CultureInfo.CurrentCulture)
     End Sub
 
@@ -628,7 +624,6 @@ Public Class emr_radiologyresultview_aspx
 
     Public Sub __DataBinding__control32(ByVal sender As Object, ByVal e As EventArgs)
         Dim target As HtmlInputHidden = CType(sender, HtmlInputHidden)
-        Dim container As IDataItemContainer = CType(target.BindingContainer, IDataItemContainer)
         target.Value = Convert.ToString(Me.Eval("IP_NO"), CultureInfo.CurrentCulture)
     End Sub
 
@@ -644,7 +639,6 @@ Public Class emr_radiologyresultview_aspx
 
     Public Sub __DataBinding__control33(ByVal sender As Object, ByVal e As EventArgs)
         Dim target As HtmlInputHidden = CType(sender, HtmlInputHidden)
-        Dim container As IDataItemContainer = CType(target.BindingContainer, IDataItemContainer)
         target.Value = Convert.ToString(Me.Eval("PD_CODE"), CultureInfo.CurrentCulture)
     End Sub
 
@@ -660,7 +654,6 @@ Public Class emr_radiologyresultview_aspx
 
     Public Sub __DataBinding__control34(ByVal sender As Object, ByVal e As EventArgs)
         Dim target As HtmlInputHidden = CType(sender, HtmlInputHidden)
-        Dim container As IDataItemContainer = CType(target.BindingContainer, IDataItemContainer)
         target.Value = Convert.ToString(Me.Eval("DOC_NAME"), CultureInfo.CurrentCulture)
     End Sub
 
@@ -678,7 +671,6 @@ Public Class emr_radiologyresultview_aspx
 
     Public Sub __DataBinding__control35(ByVal sender As Object, ByVal e As EventArgs)
         Dim target As HtmlInputHidden = CType(sender, HtmlInputHidden)
-        Dim container As IDataItemContainer = CType(target.BindingContainer, IDataItemContainer)
         target.Value = Convert.ToString(Me.Eval("PT_NO"), CultureInfo.CurrentCulture)
     End Sub
 
@@ -695,7 +687,6 @@ Public Class emr_radiologyresultview_aspx
 
     Public Sub __DataBinding__control36(ByVal sender As Object, ByVal e As EventArgs)
         Dim target As HtmlInputHidden = CType(sender, HtmlInputHidden)
-        Dim container As IDataItemContainer = CType(target.BindingContainer, IDataItemContainer)
         target.Value = Convert.ToString(Me.Eval("ORD_NO"), CultureInfo.CurrentCulture)
     End Sub
 
